@@ -7,6 +7,12 @@ Option Strict
 Public Class clsInherit
     Inherits vbpInherit8.clsBase
 
+    '特権の変数（親クラスの f_strBase は別アセンブリなので見えない）
+    Friend f_strBase As String
+
+    '保護された特権の変数
+    Protected Friend Shadows pf_strBase As String
+
     '普通のオーバーライド
     Public Overrides Sub p_mtdBaseOverrides()
 
