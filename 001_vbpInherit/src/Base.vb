@@ -42,8 +42,10 @@ Public MustInherit Class clsBase
     Public Overridable Sub p_mtdDeposit(ByVal vstrNumber As String, _
                                 ByVal vdecAmount As Decimal)
 
-        ' Only the number is checked on a deposit; the amount is added as passed, and no PIN
-        ' is asked for.
+        ' Only the number and a negative amount are checked on a deposit; no PIN is asked for.
+        If vdecAmount < 0 Then
+            Throw New OrignalErrorException("金額欄に誤りがあります。")
+        End If
         If vstrNumber = m_strNumber Then
             m_decBalance += vdecAmount
         Else
@@ -57,6 +59,10 @@ Public MustInherit Class clsBase
                               ByVal vdecAmount As Decimal, _
                               ByVal vstrPassword As String)
 
+        ' A negative amount would add to the balance.
+        If vdecAmount < 0 Then
+            Throw New OrignalErrorException("金額欄に誤りがあります。")
+        End If
         ' The number is checked before the PIN, so a wrong number is reported even when the
         ' PIN is also wrong.
         If vstrNumber = m_strNumber Then
