@@ -43,7 +43,7 @@ Public Class frmInherit
     End Sub
 
     ' //口座開設
-    Private Sub cmdExec_Click(ByVal sender As Object, _
+    Private Sub cmdOpen_Click(ByVal sender As Object, _
                               ByVal e As System.EventArgs) _
                         Handles cmdOpen.Click
 
