@@ -1,9 +1,6 @@
 using System;
 using System.Diagnostics;
 
-using static System.Console;
-using static System.Math;
-
 namespace vbpInherit8
 {
     /// <summary>

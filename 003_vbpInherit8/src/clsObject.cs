@@ -1,8 +1,5 @@
 using System;
 
-using static System.Console;
-using static System.Math;
-
 namespace vbpInherit8
 {
     /// <summary>
