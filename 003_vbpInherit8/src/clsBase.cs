@@ -143,9 +143,7 @@ namespace vbpInherit8
             {
                 Debug.WriteLine(@"vbpInherit8/clsBase/p_prpBase");
 
-                // Always returns null; the value only exists to give the getter a result.
-                string strReturn = default;
-                return strReturn;
+                return null;
             }
         }
 
@@ -160,8 +158,7 @@ namespace vbpInherit8
                 // Never read; only reachable from inside clsBase.
                 Debug.WriteLine(@"vbpInherit8/clsBase/m_prpBase");
 
-                string strReturn = default;
-                return strReturn;
+                return null;
             }
         }
 
@@ -177,8 +174,7 @@ namespace vbpInherit8
                 // Not virtual, so clsInherit.f_prpBase hides it rather than overriding it.
                 Debug.WriteLine(@"vbpInherit8/clsBase/f_prpBase");
 
-                string strReturn = default;
-                return strReturn;
+                return null;
             }
         }
 
@@ -195,8 +191,7 @@ namespace vbpInherit8
                 // Reached from clsInherit only through base.pf_prpBase.
                 Debug.WriteLine(@"vbpInherit8/clsBase/pf_prpBase");
 
-                string strReturn = default;
-                return strReturn;
+                return null;
             }
         }
         #endregion // TESTING

@@ -163,8 +163,7 @@ namespace vbpInherit8
                 // Never read; it also does not call the base getter, which is private there.
                 Debug.WriteLine(@"vbpInherit8/clsInherit/m_prpBase");
 
-                string strReturn = default;
-                return strReturn;
+                return null;
             }
         }
 

@@ -51,9 +51,8 @@ namespace vbpInhertA
             get
             {
                 Debug.WriteLine("clsBase/p_prpBase");
-                // default for String is null, so every base getter returns null.
-                String strBuff = default;
-                return strBuff;
+                // Every base getter returns null.
+                return null;
             }
         }
         private String m_prpBase
@@ -61,8 +60,7 @@ namespace vbpInhertA
             get
             {
                 Debug.WriteLine("clsBase/m_prpBase");
-                String strBuff = default;
-                return strBuff;
+                return null;
             }
         }
         internal String f_prpBase
@@ -70,8 +68,7 @@ namespace vbpInhertA
             get
             {
                 Debug.WriteLine("clsBase/f_prpBase");
-                String strBuff = default;
-                return strBuff;
+                return null;
             }
         }
         protected internal String pf_prpBase
@@ -79,8 +76,7 @@ namespace vbpInhertA
             get
             {
                 Debug.WriteLine("clsBase/pf_prpBase");
-                String strBuff = default;
-                return strBuff;
+                return null;
             }
         }
         /// <summary>

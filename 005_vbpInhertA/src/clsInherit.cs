@@ -72,8 +72,7 @@ namespace vbpInhertA
             get
             {
                 Debug.WriteLine("clsInherit/m_prpBase");
-                String strBuff = default;
-                return strBuff;
+                return null;
             }
         }
         new internal String f_prpBase
