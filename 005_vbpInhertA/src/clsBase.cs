@@ -8,8 +8,6 @@ namespace vbpInhertA
     /// </summary>
     public abstract class clsBase
     {
-
-        // === VBP PLAIN ===
         public virtual void p_mtdBaseOverrides()
         {
             Debug.WriteLine("clsBase/p_mtdBaseOverrides");

@@ -5,8 +5,6 @@ namespace vbpInhertA
 {
     public class clsInherit : clsBase
     {
-
-        // === VBP PLAIN ===
         public override void p_mtdBaseOverrides()
         {
             // Trace is written before calling base, so derived lines always precede base lines in

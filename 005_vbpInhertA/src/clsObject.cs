@@ -8,7 +8,6 @@ namespace vbpInhertA
 
         public void p_mtdExec()
         {
-            // === VBP PLAIN ===
             m_objTest.p_mtdBaseOverrides();
             // Overridden virtual, so the derived method runs first and then calls down, giving a
             // derived trace line followed by the base trace line.
